@@ -27,5 +27,7 @@ Public Class FormLizenzCheck
 
     Private Sub TimerCheck_Tick(sender As Object, e As EventArgs) Handles TimerCheck.Tick
         Dim blnLIZENZOK As Boolean = True
+        blnLIZENZOK = UserControlLizenzCheck1.IsLizenzValid()
+        If Not blnLIZENZOK Then Me.Show()
     End Sub
 End Class

@@ -1,11 +1,11 @@
-Namespace ServiceBravaTra
+Namespace ServiceIntraSell
 
     '''<remarks/>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")>  _
-    Public Class ServiceBravaTraSoapClient
-        Inherits System.ServiceModel.ClientBase(Of BelviVan.ServiceBravaTra.ServiceBravaTraSoap)
-        Implements BelviVan.ServiceBravaTra.ServiceBravaTraSoap
+    Public Class ServiceIntraSellSoapClient
+        Inherits System.ServiceModel.ClientBase(Of BelviVan.ServiceIntraSell.ServiceIntraSellSoap)
+        Implements BelviVan.ServiceIntraSell.ServiceIntraSellSoap
         
         ''' <summary>
         ''' Reads the endpoint for this contract from the application configuration; WCF throws if
@@ -35,7 +35,7 @@ Namespace ServiceBravaTra
         End Sub
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function ServiceBravaTra_ServiceBravaTraSoap_Ping(ByVal request As PingRequest) As PingResponse Implements ServiceBravaTraSoap.Ping
+        Public Function ServiceIntraSell_ServiceIntraSellSoap_Ping(ByVal request As PingRequest) As PingResponse Implements ServiceIntraSellSoap.Ping
             Return MyBase.Channel.Ping(request)
         End Function
         
@@ -48,12 +48,12 @@ Namespace ServiceBravaTra
             inValue.Body.Firma = Firma
             ' The cast routes the call through the interface to the channel, because the
             ' request-typed Ping is exposed only under another name.
-            Dim retVal As PingResponse = CType(Me,ServiceBravaTraSoap).Ping(inValue)
+            Dim retVal As PingResponse = CType(Me,ServiceIntraSellSoap).Ping(inValue)
             Return retVal.Body.PingResult
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function LizenzCheck(ByVal request As LizenzCheckRequest) As LizenzCheckResponse Implements ServiceBravaTraSoap.LizenzCheck
+        Public Function LizenzCheck(ByVal request As LizenzCheckRequest) As LizenzCheckResponse Implements ServiceIntraSellSoap.LizenzCheck
             Return MyBase.Channel.LizenzCheck(request)
         End Function
         
@@ -66,7 +66,7 @@ Namespace ServiceBravaTra
             inValue.Body.Firma = Firma
             inValue.Body.UID = UID
             inValue.Body.Lizenzkey = Lizenzkey
-            Dim retVal As LizenzCheckResponse = CType(Me,ServiceBravaTraSoap).LizenzCheck(inValue)
+            Dim retVal As LizenzCheckResponse = CType(Me,ServiceIntraSellSoap).LizenzCheck(inValue)
             Return retVal.Body.LizenzCheckResult
         End Function
     End Class
