@@ -17,7 +17,7 @@ Public Class FormLizenzCheck
         End Try
     End Sub
 
-    Private Sub FormStart_Verlassen() Handles MyBase.Verlassen
+    Private Sub FormLizenzCheck_Verlassen() Handles MyBase.Verlassen
         Try
             Me.Hide()
         Catch ex As Exception
